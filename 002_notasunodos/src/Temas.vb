@@ -26,10 +26,10 @@ Public Class Temas
         b = HallaDir.GetLength(0)
 
         Try
-            ' Mid drops the "\temas\" prefix to leave the folder name. For example, with path
-            ' "C:\app", ruta is 13 characters, so the text from character 14 on is the theme name.
+            ' GetFileName drops the "\temas\" prefix to leave the folder name, whichever separator
+            ' the system puts before it.
             For a = 0 To HallaDir.Length
-                lvtema.Items.Add(Mid(HallaDir(a), ruta.Length + 1), 0)
+                lvtema.Items.Add(System.IO.Path.GetFileName(HallaDir(a)), 0)
             Next
         Catch
         End Try
@@ -47,7 +47,8 @@ Public Class Temas
             ' unchanged.
             Dim lista As ListViewItem = lvtema.SelectedItems.Item(0)
             notatema.tema = path & "\temas\" & lista.Text & "\"
-            imagentema = Bitmap.FromFile(path & "\temas\" & lista.Text & "\" & "8.bmp")
+            ' GetFullPath turns the "\" path into one that the system's image loader opens.
+            imagentema = Bitmap.FromFile(System.IO.Path.GetFullPath(path & "\temas\" & lista.Text & "\" & "8.bmp"))
             ' The preview colour is the top-left pixel of the theme's 8.bmp.
             notatema.BackColor = imagentema.GetPixel(0, 0)
             imagentema.Dispose()
@@ -60,7 +61,7 @@ Public Class Temas
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' If no theme was clicked, seltema is still Nothing here.
-        temapo = seltema
+        ctema = seltema
         Me.Close()
     End Sub
 

@@ -24,7 +24,7 @@ Public Class progavisos
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Guardar runs before sumacont, so this note is saved under the current contador. The date
         ' is passed without its time part.
-        Guardar(ruta2 & "\notasuno\", contador, True, Me.txttitulo.Text, txttexto.Rtf, ntema, nleft, ntop, nopacidad, True, True, Me.fecha.Value.Date, "no", False, nancho, nalto)
+        Guardar(ruta2 & "\notasuno\", contador, True, Me.txttitulo.Text, txttexto.Rtf, ctema, cleft, ctop, copacidad, True, True, Me.fecha.Value.Date, "no", False, cancho, calto)
         sumacont()
         Me.rellenar(ruta2 & "\notasuno\")
         Me.txttitulo.Text = ""
