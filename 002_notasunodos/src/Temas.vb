@@ -21,7 +21,6 @@ Public Class Temas
         lvtema.Columns.Add("Teas", Me.lvtema.Width - 25, HorizontalAlignment.Left)
         'Path recorrer
         Dim HallaDir() As String = Directory.GetDirectories(path & "\temas\")
-        Dim ruta As String = path & "\temas\"
         Dim a, b As Integer
         b = HallaDir.GetLength(0)
 
@@ -35,7 +34,6 @@ Public Class Temas
         End Try
 
         HallaDir = Nothing
-        ruta = Nothing
         b = 0
         a = 0
     End Sub
