@@ -12,6 +12,14 @@ Public Class TemasPruebas
         Return ventana
     End Function
 
+    ' Installs through "Instalar Tema...", answering the file dialog with nut and the message that
+    ' follows; returns the captions of both.
+    Private Function instalar(ByVal ventana As Temas, ByVal nut As String) As List(Of String)
+        Dim titulos As List(Of String) = contestar(nut, "Open", "OK")
+        ventana.Button3.PerformClick()
+        Return titulos
+    End Function
+
     <Fact>
     Public Sub ListaCadaTema()
         Dim ventana As Temas = abrir("azul", "amarillo")
@@ -71,10 +79,7 @@ Public Class TemasPruebas
         Dim fuente As String = copiartema(carpeta(), "verde")
         IO.File.WriteAllText(fuente & "/verde.nut", "")
 
-        Dim titulos As List(Of String) = contestar(fuente & "/verde.nut", "Open", "OK")
-        ventana.Button3.PerformClick()
-
-        Assert.Equal("Tema instalado", titulos(1))
+        Assert.Equal("Tema instalado", instalar(ventana, fuente & "/verde.nut")(1))
         Assert.Equal(11, IO.Directory.GetFiles(Module1.path & "/temas/verde").Length)
         Assert.Contains("verde", ventana.lvtema.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
         ventana.Close()
@@ -87,14 +92,10 @@ Public Class TemasPruebas
         IO.File.WriteAllText(fuente & "/amarillo.nut", "")
         IO.File.WriteAllText(fuente & "/roto.nut", "")
 
-        Dim titulos As List(Of String) = contestar(fuente & "/amarillo.nut", "Open", "OK")
-        ventana.Button3.PerformClick()
-        Assert.Equal("No se puede instalar", titulos(1))
+        Assert.Equal("No se puede instalar", instalar(ventana, fuente & "/amarillo.nut")(1))
 
         IO.File.Delete(fuente & "/m.png")
-        titulos = contestar(fuente & "/roto.nut", "Open", "OK")
-        ventana.Button3.PerformClick()
-        Assert.Equal("Tema no valido", titulos(1))
+        Assert.Equal("Tema no valido", instalar(ventana, fuente & "/roto.nut")(1))
         Assert.False(IO.Directory.Exists(Module1.path & "/temas/roto"))
         Assert.Equal(1, ventana.lvtema.Items.Count)
         ventana.Close()
