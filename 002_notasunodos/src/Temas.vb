@@ -27,7 +27,7 @@ Public Class Temas
         Try
             ' GetFileName drops the "\temas\" prefix to leave the folder name, whichever separator
             ' the system puts before it.
-            For a = 0 To HallaDir.Length
+            For a = 0 To HallaDir.Length - 1
                 lvtema.Items.Add(System.IO.Path.GetFileName(HallaDir(a)), 0)
             Next
         Catch
@@ -39,7 +39,7 @@ Public Class Temas
     End Sub
 
     Private Sub lvtema_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvtema.Click
-        Dim imagentema As Bitmap = New Bitmap(11, 18)
+        Dim imagentema As Bitmap
         Try
             ' Clicking without a selection throws here, and the catch leaves the preview
             ' unchanged.
@@ -107,6 +107,8 @@ Public Class Temas
                         ' The list is refreshed so the new theme shows at once.
                         rellenar()
                     Catch
+                        ' A copy that fails partway leaves no half-filled theme behind.
+                        If Directory.Exists(path & "\temas\" & solonombre) Then Directory.Delete(path & "\temas\" & solonombre, True)
                         MsgBox("No se puede instalar el tema. Solo el Administrador puede instalar temas", 48, "No se puede instalar")
                     End Try
 

@@ -24,6 +24,12 @@ Namespace controlnota
                     nuevas(8) = Image.FromFile(IO.Path.GetFullPath(value & "c.png"))
                 End If
                 _tema = value
+                ' The images of the previous theme are released.
+                If imagenes IsNot Nothing Then
+                    For Each vieja As Image In imagenes
+                        vieja.Dispose()
+                    Next
+                End If
                 imagenes = nuevas
                 Me.Invalidate()
             End Set

@@ -58,8 +58,8 @@ Public Class progavisos
             contador = New FileStream(archivos(x), FileMode.Open)
             Dim reader As New StreamReader(contador)
 
-            ' A bad line is ignored. Any field not yet read keeps the value from the previous file
-            ' in this loop.
+            ' A file with a bad line is not listed, as the fields not yet read still hold the
+            ' previous file's values.
             Try
                 ' Lines are read in a fixed order: number, visible flag, title, text, left, top,
                 ' count, two flags, date, last-date marker, archive flag, width, height, then the
@@ -82,6 +82,7 @@ Public Class progavisos
                 cuerpo = reader.ReadToEnd
 
             Catch
+                ultimafecha = Nothing
             End Try
 
             reader.Close()

@@ -59,6 +59,10 @@ Partial Public Class Form1
                 llave = CInt(lector.ReadLine)
                 nota = lector.ReadToEnd
             Catch
+                ' A note that can't be read is left as it is, not rewritten with another note's data.
+                lector.Close()
+                st.Close()
+                Continue For
             End Try
 
             ' The file must be released before it is reopened with Create, which empties it.
