@@ -20,7 +20,7 @@ Partial Public Class Form1
             proc = procs(i)
             If proc.ProcessName.ToString = "notasunodos" Then
                 MsgBox("Se está ejecutando una versión anterior de NOTASuno, " & vbNewLine & _
-                        "el programa de instalación la cerrará", 64 + 0, "NOTASuno")
+                        "el programa de instalación la cerrará", MsgBoxStyle.Information, "NOTASuno")
                 ' Exit For: only the first process with this name is closed.
                 proc.Kill()
                 Exit For

@@ -81,7 +81,7 @@ Public Class Temas
                 Dim solonombre As String = Mid(filen, 1, filen.Length - 4)
                 ' Duplicates are detected by the file name only, not by the theme content.
                 If Directory.Exists(path & "\temas\" & solonombre) = True Then
-                    MsgBox("Este tema ya existe, si está seguro que es distinto puede cambiar el nombre del archivo de tema.", 64, "No se puede instalar")
+                    MsgBox("Este tema ya existe, si está seguro que es distinto puede cambiar el nombre del archivo de tema.", MsgBoxStyle.Information, "No se puede instalar")
                 Else
                     Try
                         ' All eleven files are checked before the folder is created, so an invalid
@@ -103,13 +103,13 @@ Public Class Temas
                         File.Copy(carpeta & "\c.png", path & "\temas\" & solonombre & "\c.png")
                         File.Copy(carpeta & "\m.png", path & "\temas\" & solonombre & "\m.png")
                         File.Copy(carpeta & "\cf.bmp", path & "\temas\" & solonombre & "\cf.bmp")
-                        MsgBox("Tema instalado", 64, "Tema instalado")
+                        MsgBox("Tema instalado", MsgBoxStyle.Information, "Tema instalado")
                         ' The list is refreshed so the new theme shows at once.
                         rellenar()
                     Catch
                         ' A copy that fails partway leaves no half-filled theme behind.
                         If Directory.Exists(path & "\temas\" & solonombre) Then Directory.Delete(path & "\temas\" & solonombre, True)
-                        MsgBox("No se puede instalar el tema. Solo el Administrador puede instalar temas", 48, "No se puede instalar")
+                        MsgBox("No se puede instalar el tema. Solo el Administrador puede instalar temas", MsgBoxStyle.Exclamation, "No se puede instalar")
                     End Try
 
                 End If
