@@ -18,7 +18,7 @@ Partial Public Class Form1
         Dim i As Integer
         For i = 0 To procs.Length - 1
             proc = procs(i)
-            If proc.ProcessName.ToString = "notasunodos" Then
+            If proc.ProcessName = "notasunodos" Then
                 MsgBox("Se está ejecutando una versión anterior de NOTASuno, " & vbNewLine & _
                         "el programa de instalación la cerrará", MsgBoxStyle.Information, "NOTASuno")
                 ' Exit For: only the first process with this name is closed.
@@ -42,12 +42,10 @@ Partial Public Class Form1
     Public Sub cargadb(ByVal pathdb As String)
         Dim i, llave As Integer
         Dim nota As String
-        Dim notas(), pathnota As String
+        Dim notas() As String
         Dim st As IO.FileStream
         Dim lector As IO.StreamReader
         Dim writer As IO.StreamWriter
-
-        pathnota = pathdb & "nota"
 
         'Actualizo todas las notas existentes
         notas = IO.Directory.GetFiles(pathdb, "nota*")

@@ -21,8 +21,7 @@ Public Class Temas
         lvtema.Columns.Add("Teas", Me.lvtema.Width - 25, HorizontalAlignment.Left)
         'Path recorrer
         Dim HallaDir() As String = Directory.GetDirectories(path & "\temas\")
-        Dim a, b As Integer
-        b = HallaDir.GetLength(0)
+        Dim a As Integer
 
         Try
             ' GetFileName drops the "\temas\" prefix to leave the folder name, whichever separator
@@ -34,7 +33,6 @@ Public Class Temas
         End Try
 
         HallaDir = Nothing
-        b = 0
         a = 0
     End Sub
 

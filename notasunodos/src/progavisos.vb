@@ -49,9 +49,6 @@ Public Class progavisos
         Dim nancho As Integer
         Dim nalto As Integer
 
-        Dim sfile As String
-        sfile = pathdb & "nota"
-
         Dim contador As FileStream
         Dim archivos() As String = Directory.GetFiles(pathdb, "nota*")
         For x = 0 To archivos.Length - 1
@@ -123,7 +120,6 @@ Public Class progavisos
         archivo = Nothing
         nancho = 0
         nalto = 0
-        sfile = Nothing
         archivos = Nothing
     End Sub
 
