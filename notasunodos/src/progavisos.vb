@@ -49,11 +49,11 @@ Public Class progavisos
         Dim nancho As Integer
         Dim nalto As Integer
 
-        Dim contador As FileStream
+        Dim st As FileStream
         Dim archivos() As String = Directory.GetFiles(pathdb, "nota*")
         For x = 0 To archivos.Length - 1
-            contador = New FileStream(archivos(x), FileMode.Open)
-            Dim reader As New StreamReader(contador)
+            st = New FileStream(archivos(x), FileMode.Open)
+            Dim reader As New StreamReader(st)
 
             ' A file with a bad line is not listed, as the fields not yet read still hold the
             ' previous file's values.
@@ -83,7 +83,7 @@ Public Class progavisos
             End Try
 
             reader.Close()
-            contador.Close()
+            st.Close()
 
             ' Only files whose last-date marker is "no" and whose ninth line is True are listed as
             ' pending.
